@@ -1,0 +1,88 @@
+Module Routines
+
+
+    Friend Function About() As String
+        Dim LineBreak As String = vbCrLf
+        Dim App As String = My.Application.Info.Description & LineBreak & LineBreak
+
+        About = Application.ProductName & LineBreak & "Version " & Application.ProductVersion & LineBreak & "" & My.Application.Info.Copyright & LineBreak & "All Rights Reserved" & LineBreak & LineBreak & App & LineBreak
+    End Function
+
+
+    ''' <summary>
+    ''' "File" gives yyyy-MM-dd HH.mm.ss.fff, with dots because colons are not allowed in file
+    ''' names. "Dir" gives yyyy-MM. Any other value uses the culture's default ToString.
+    ''' </summary>
+    Friend Function FormatNameDate(ByRef PhotoDate As Date, ByRef Method As String) As String
+
+        Dim yr As Integer, MD As Integer, dy As Integer, hr As Integer, mn As Integer, sc As Integer, ms As Integer
+        Dim dayStr As String, monthStr As String, msStr As String, secStr As String, minuteStr As String, hourStr As String, yearStr As String
+
+        yr = Year(PhotoDate)
+        MD = Month(PhotoDate)
+        dy = Day(PhotoDate)
+
+        hr = Hour(PhotoDate)
+        mn = Minute(PhotoDate)
+        sc = Second(PhotoDate)
+        ms = PhotoDate.Millisecond
+
+        ' Padding with zeros and taking the right-hand digits keeps widths fixed so names sort by
+        ' time. For example, 7 ms becomes 007.
+        yearStr = Right("0000" & yr.ToString, 4)
+        monthStr = Right("00" & MD.ToString, 2)
+        dayStr = Right("00" & dy.ToString, 2)
+
+        hourStr = Right("00" & hr.ToString, 2)
+        minuteStr = Right("00" & mn.ToString, 2)
+        secStr = Right("00" & sc.ToString, 2)
+        msStr = Right("000" & ms.ToString, 3)
+
+        If Method = "File" Then
+            FormatNameDate = yearStr & "-" & monthStr & "-" & dayStr & " " & hourStr & "." & minuteStr & "." & secStr & "." & msStr
+        Else
+            If Method = "Dir" Then
+                FormatNameDate = yearStr & "-" & monthStr
+            Else
+                FormatNameDate = PhotoDate.ToString
+            End If
+        End If
+
+    End Function
+
+
+    Public Sub PurchaseProgram()
+
+        frmPrintScreen.prcWebPage.Start()
+
+    End Sub
+
+
+    ''' <summary>
+    ''' The window moves by the border size, so its client area stays on the same screen spot.
+    ''' ShowBar reverses this and must stay in step with it.
+    ''' </summary>
+    Friend Sub HideBar(ByRef Window As Form)
+
+        Window.FormBorderStyle = Windows.Forms.FormBorderStyle.None
+        Window.Location = New Point(Window.Location.X + 8, Window.Location.Y + 26)
+
+    End Sub
+
+
+    Friend Sub ShowBar(ByRef Window As Form)
+
+        Window.FormBorderStyle = Windows.Forms.FormBorderStyle.SizableToolWindow
+        Window.Location = New Point(Window.Location.X - 8, Window.Location.Y - 26)
+
+    End Sub
+
+    ''' <summary>
+    ''' Stores the result on the credentials and also returns it.
+    ''' </summary>
+    Friend Function VerifyTweeter(ByRef appset As AppSettingsClass) As Boolean
+        appset.TweetUser.Credentials.Verified = TwitterVB.Twitter.VerifyCredentials(appset.TweetUser.Credentials.Username, appset.TweetUser.Credentials.Password)
+        Return appset.TweetUser.Credentials.Verified
+    End Function
+
+End Module
