@@ -45,10 +45,10 @@ Friend Class AppSettingsClass
         SetSaveFolder = False
 
         If Directory.Exists(FolderName) = True Then
-            ' A trailing backslash is added so callers can append a filename directly, for example
-            ' "C:\Shots" becomes "C:\Shots\".
-            If FolderName(FolderName.Length - 1) <> "\" Then
-                SaveFolderName = FolderName & ("\")
+            ' A trailing separator is added so callers can append a filename directly, for example
+            ' "C:\Shots" becomes "C:\Shots\" on Windows and "/shots" becomes "/shots/" on Linux.
+            If FolderName(FolderName.Length - 1) <> Path.DirectorySeparatorChar Then
+                SaveFolderName = FolderName & Path.DirectorySeparatorChar
             Else
                 SaveFolderName = FolderName
             End If

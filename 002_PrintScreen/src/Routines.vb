@@ -20,7 +20,7 @@ Module Routines
 
         yr = Year(PhotoDate)
         MD = Month(PhotoDate)
-        dy = Day(PhotoDate)
+        dy = DateAndTime.Day(PhotoDate)
 
         hr = Hour(PhotoDate)
         mn = Minute(PhotoDate)
@@ -75,6 +75,23 @@ Module Routines
         Window.FormBorderStyle = Windows.Forms.FormBorderStyle.SizableToolWindow
         Window.Location = New Point(Window.Location.X - 8, Window.Location.Y - 26)
 
+    End Sub
+
+    ''' <summary>
+    ''' Pixel ticks along a ruler window: every 10 pixels, longer every 50, numbered every 100.
+    ''' </summary>
+    Friend Sub DrawRuler(ByVal Graphics As Graphics, ByVal Length As Integer, ByVal Vertical As Boolean, ByVal Font As Font)
+        For Position As Integer = 0 To Length Step 10
+            Dim Tick As Integer = If(Position Mod 50 = 0, 14, 7)
+            If Vertical Then
+                Graphics.DrawLine(Pens.Black, 0, Position, Tick, Position)
+            Else
+                Graphics.DrawLine(Pens.Black, Position, 0, Position, Tick)
+            End If
+            If Position Mod 100 = 0 Then
+                Graphics.DrawString(Position.ToString, Font, Brushes.Black, If(Vertical, New PointF(Tick, Position), New PointF(Position, Tick)))
+            End If
+        Next
     End Sub
 
     ''' <summary>

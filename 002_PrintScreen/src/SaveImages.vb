@@ -4,7 +4,7 @@
 ''' </summary>
 Module SaveImages
     Friend Sub SaveImageBMP(ByVal Filename As String, ByRef ClipImage As Bitmap)
-        ClipImage.Save(Filename)
+        ClipImage.Save(Filename, Imaging.ImageFormat.Bmp)
     End Sub
 
     Friend Sub SaveImageJPG(ByVal Filename As String, ByRef ClipImage As Bitmap)

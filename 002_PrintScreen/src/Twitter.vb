@@ -47,7 +47,7 @@ Public Class Twitter
                 Else
                     Me.Close()
                 End If
-            Case ControlChars.Esc
+            Case ChrW(Keys.Escape)
                 If (cbStayOpen.Checked) Then
                     UpdateDisplay()
                     txtTweet.Text = ""
@@ -79,7 +79,7 @@ Public Class Twitter
                     MsgBox("Wrong Login Credentials")
                     AppSettings.TweetUser.Credentials.Verified = False
                 End If
-                If (Not AppSettings.TweetUser.Credentials.LoggedIn) Then
+                If (AppSettings.TweetUser.Credentials.Verified) Then
                     twii.AuthenticateAs(AppSettings.TweetUser.Credentials.Username, _
                      AppSettings.TweetUser.Credentials.Password)
                     AppSettings.TweetUser.Credentials.LoggedIn = True
@@ -120,7 +120,7 @@ Public Class Twitter
             Dim boundary As String = Guid.NewGuid().ToString()
             Dim boundaryStart As String = String.Format("--{0}", (boundary))
             Dim boundaryEnd As String = String.Format("--{0}--", (boundary))
-            Dim request As HttpWebRequest = DirectCast(WebRequest.Create("https://twitpic.com/api/uploadAndPost"), HttpWebRequest)
+            Dim request As HttpWebRequest = DirectCast(WebRequest.Create(My.Settings.TwitPicAddress), HttpWebRequest)
             With request
                 .PreAuthenticate = True
                 .AllowWriteStreamBuffering = True

@@ -170,9 +170,9 @@ Public Class frmSettingsForm
 
         fldWatch.Description = "Choose the Directory to watch?"
         If fldWatch.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' A trailing backslash is added to every watched folder, and the same folder can be
+            ' A trailing separator is added to every watched folder, and the same folder can be
             ' added twice.
-            Directory = fldWatch.SelectedPath & "\"
+            Directory = fldWatch.SelectedPath & IO.Path.DirectorySeparatorChar
 
             If (IO.Directory.Exists(Directory)) Then
                 lbDirectories.Items.Add(Directory)

@@ -1,7 +1,7 @@
 Public Class frmText
 
     Private Sub frmText_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Icon = My.Resources._2008_12_23_21_12_19___Blank_Private_Tier_icon
+        Me.Icon = My.Resources._2008_12_23_21_12_19___Blank_SeltaRa_icon
         Me.Text = "Text Box"
     End Sub
 

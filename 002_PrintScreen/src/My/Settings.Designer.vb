@@ -187,6 +187,15 @@ Namespace My
                 Me("InstallDate") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://twitpic.com/api/uploadAndPost")>  _
+        Public ReadOnly Property TwitPicAddress() As String
+            Get
+                Return CType(Me("TwitPicAddress"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
