@@ -32,11 +32,12 @@ Public Class CaptureTests
     End Sub
 
     ''' <summary>
-    ''' Switches the cycle on from the menu until Saved holds, then off again.
+    ''' Switches the cycle on from the menu, does Meanwhile, waits until Saved holds, then switches it off.
     ''' </summary>
-    Private Shared Sub CycleUntil(ByVal Saved As Func(Of Boolean))
+    Private Shared Sub CycleUntil(ByVal Saved As Func(Of Boolean), Optional ByVal Meanwhile As Action = Nothing)
         Ui.Run(Sub() Ui.MainWindow.ctxEnabled.PerformClick())
         Try
+            If Meanwhile IsNot Nothing Then Meanwhile()
             Assert.True(Ui.WaitFor(Saved))
             Threading.Thread.Sleep(3 * AppSettings.CycleInterval)
         Finally
@@ -74,7 +75,7 @@ Public Class CaptureTests
         Ui.AsFullVersion(Sub()
                              Ui.Run(Sub()
                                         Dim Window As frmSettingsForm = Global.PrintScreen.My.Forms.frmSettingsForm
-                                        Window.Display(AppSettings)
+                                        Ui.MainWindow.ctxSettings.PerformClick()
                                         Window.txtSaveDirectory.Text = Folder
                                         Window.cbClearClipWindow.Checked = False
                                         Window.rbImgBmp.Checked = True
@@ -99,14 +100,33 @@ Public Class CaptureTests
     End Sub
 
     <Fact>
-    Public Sub CleanClipTrimsTheClipboardTextAndClosesItself()
+    Public Sub CleanClipTrimsTheClipboardTextAndClosesItselfWhileTheCycleGoesOnSaving()
+        Dim Folder As String = Ui.NewFolder
         Ui.Run(Sub()
-                   Clipboard.SetText("  trimmed text  ")
-                   Ui.MainWindow.ctxCleanClip.PerformClick()
-                   Assert.Equal("  trimmed text  ", Ui.OpenWindows(Of frmCleanClip).Single.txtClipPreview.Text)
-                   Assert.Equal("trimmed text", Clipboard.GetText)
+                   Settings.SaveFolder = Folder
+                   Ui.MainWindow.LoadSettings(AppSettings)
                End Sub)
+        ' Bounded, so that a window thread stuck on the clipboard fails the test instead of hanging it.
+        Assert.True(Task.Run(Sub() CycleUntil(Function() PreviousWindow.ImageFilename.StartsWith(Folder),
+                                              Sub()
+                                                  Ui.Run(Sub()
+                                                             Clipboard.SetText("  trimmed text  ")
+                                                             Ui.MainWindow.ctxCleanClip.PerformClick()
+                                                             Assert.Equal("  trimmed text  ", Ui.OpenWindows(Of frmCleanClip).Single.txtClipPreview.Text)
+                                                             Assert.Equal("trimmed text", Clipboard.GetText)
+                                                             ' A text box's copy leaves the clipboard with the program itself.
+                                                             Ui.MainWindow.ctxTextBox.PerformClick()
+                                                             With Ui.OpenWindows(Of frmText).Single.txtText
+                                                                 .Text = "copied"
+                                                                 .SelectAll()
+                                                                 .Copy()
+                                                             End With
+                                                         End Sub)
+                                                  Threading.Thread.Sleep(3 * AppSettings.CycleInterval)
+                                                  Ui.Bash("import -window root png:- | xclip -selection clipboard -t image/png -i")
+                                              End Sub)).Wait(TimeSpan.FromSeconds(30)))
         Assert.True(Ui.WaitFor(Function() Ui.OpenWindows(Of frmCleanClip).Count = 0))
+        Ui.Run(Sub() Ui.OpenWindows(Of frmText).Single.Close())
     End Sub
 
     <Fact>
