@@ -1,6 +1,6 @@
 ' Stand-in for the Twitter and TwitPic servers, which cannot be had here.
 ' TwitterServer.exe PORT USER:PASSWORD... listens on 127.0.0.1 only. It checks the accounts given on
-' its command line, keeps and prints each status it accepts, and takes TwitPic uploads, storing
+' its command line, prints each status it accepts, and takes TwitPic uploads, storing
 ' the image bytes unchanged in the folder "media" under the current directory.
 Imports System.IO
 Imports System.Net
@@ -10,7 +10,6 @@ Imports System.Text.RegularExpressions
 Module TwitterServer
     Private ReadOnly Latin1 As Encoding = Encoding.GetEncoding("iso-8859-1")
     Private ReadOnly Accounts As New Dictionary(Of String, String)
-    Private ReadOnly Statuses As New List(Of String)
     Private Address As String = ""
 
     Sub Main(ByVal Args As String())
@@ -80,7 +79,6 @@ Module TwitterServer
     End Function
 
     Private Sub Post(ByVal User As String, ByVal Text As String)
-        Statuses.Add(User & ": " & Text)
         Console.WriteLine("status " & User & ": " & Text)
     End Sub
 
