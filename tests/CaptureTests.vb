@@ -28,6 +28,18 @@ Public Class CaptureTests
                    Assert.Equal(300, Loaded.CycleInterval)
                    Assert.False(Loaded.ClearClipWindow)
                    Assert.Equal(300, Main.tmrCycle.Interval)
+
+                   ' An empty or non-positive interval keeps the previous one; the rest is saved.
+                   For Each Entry As String In {"", "0"}
+                       Window = Global.PrintScreen.My.Forms.frmSettingsForm
+                       Window.Display(AppSettings)
+                       Window.txtCycleInterval.Text = Entry
+                       Window.cbClearClipWindow.Checked = (Entry = "")
+                       Window.btnApply.PerformClick()
+                       Assert.Equal(300, Settings.CycleInterval)
+                       Assert.Equal(Entry = "", Settings.ClearClipWindow)
+                       Window.Close()
+                   Next
                End Sub)
     End Sub
 
@@ -97,6 +109,14 @@ Public Class CaptureTests
         End Using
         Assert.Equal(2, IO.Directory.GetFiles(IO.Path.GetDirectoryName(PreviousWindow.ImageFilename)).Length)
         Assert.True(Clipboard.ContainsImage)
+
+        ' A metafile is written as one, not as PNG data under a .wmf name.
+        Dim Metafile As String = IO.Path.Combine(Folder, "picture.wmf")
+        SaveImageWMF(Metafile, New Bitmap(Picture))
+        Using Saved As Image = Image.FromFile(Metafile)
+            Assert.Equal(Imaging.ImageFormat.Wmf, Saved.RawFormat)
+            Assert.Equal(New Size(640, 480), Saved.Size)
+        End Using
     End Sub
 
     <Fact>

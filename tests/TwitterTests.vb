@@ -64,6 +64,25 @@ Public Class TwitterTests
         Handle(Window, "txtTweet_KeyPress", Window.txtTweet, New KeyPressEventArgs(ChrW(Key)))
     End Sub
 
+    ''' <summary>
+    ''' Runs Job and gives the text of each message box it showed, closing each one as a user
+    ''' would. Only on the window thread.
+    ''' </summary>
+    Private Shared Function Boxes(ByVal Job As Action) As List(Of String)
+        Dim Texts As New List(Of String)
+        Using Closer As New Timer With {.Interval = 100}
+            AddHandler Closer.Tick, Sub()
+                                        For Each Box As Form In Ui.OpenWindows(Of Form).Where(Function(Open) Open.GetType.Name = "MessageBoxForm")
+                                            Texts.Add(Box.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Box))
+                                            Box.Close()
+                                        Next
+                                    End Sub
+            Closer.Start()
+            Job()
+        End Using
+        Return Texts
+    End Function
+
     <Fact>
     Public Sub VerifySaysAcceptedOrNotAccepted()
         Ui.Run(Sub()
@@ -88,6 +107,11 @@ Public Class TwitterTests
                    Window.Display(AppSettings)
                    Assert.False(Window.cbPhoto.Enabled)
                    Window.cbStayOpen.Checked = True
+                   AppSettings.TweetUser.Credentials.Password = "wrong"
+                   Window.txtTweet.Text = "not sent"
+                   Assert.Equal({"Wrong Login Credentials"}, Boxes(Sub() Press(Window, Keys.Enter)))
+                   Assert.False(AppSettings.TweetUser.Credentials.LoggedIn)
+                   AppSettings.TweetUser.Credentials.Password = "secret"
                    Window.txtTweet.Text = New String("x"c, 150)
                    Assert.Equal("-10", Window.lblLength.Text)
                    Window.txtTweet.Text = "first tweet"
@@ -100,6 +124,7 @@ Public Class TwitterTests
                    Assert.True(Window.IsDisposed)
                End Sub)
         Assert.True(Server.Saw("status tester: first tweet"))
+        Assert.False(Server.Saw("status tester: not sent"))
     End Sub
 
     <Fact>
@@ -116,6 +141,12 @@ Public Class TwitterTests
                                      PreviousWindow.ClipTheBoardOn = False
                                      PreviousWindow.ImageFilename = Picture
                                      Window.cbPhoto.Checked = True
+                                     Window.cbStayOpen.Checked = True
+                                     AppSettings.TweetUser.Credentials.Password = "wrong"
+                                     Window.txtTweet.Text = "refused picture"
+                                     Assert.Equal({"Tweet Error "}, Boxes(Sub() Press(Window, Keys.Enter)))
+                                     AppSettings.TweetUser.Credentials.Password = "secret"
+                                     Window.cbStayOpen.Checked = False
                                      Window.txtTweet.Text = "with picture"
                                      Press(Window, Keys.Enter)
                                  End Sub)

@@ -104,6 +104,8 @@ Public Class Twitter
 
         StopTwitter()
         file = TwitPicUpload(Filename, Messege, AppSettings.TweetUser.Credentials.Username, AppSettings.TweetUser.Credentials.Password)
+        ' An empty result means that nothing was posted.
+        If file = "" Then MsgBox("Tweet Error ")
         UpdateDisplay()
     End Sub
 

@@ -70,9 +70,9 @@ Public Class frmSettingsForm
     End Sub
     Friend Sub SaveSettings()
         FormAppSettings.SetSaveFolder(txtSaveDirectory.Text)
-        ' CInt throws if the text is empty or not a number, after the save folder has already been
-        ' stored and before the later fields are.
-        FormAppSettings.CycleInterval = CInt(txtCycleInterval.Text)
+        ' The cycle timer takes only a positive number of milliseconds, so an empty, non-numeric or
+        ' non-positive entry keeps the previous interval.
+        If IsNumeric(txtCycleInterval.Text) AndAlso CInt(txtCycleInterval.Text) > 0 Then FormAppSettings.CycleInterval = CInt(txtCycleInterval.Text)
         FormAppSettings.ClearClipWindow = cbClearClipWindow.Checked
         FormAppSettings.DirectoryMoniterEnable = cbDirectoryMoniterEnabled.Checked
         ' Once the credentials are verified, edits in the login boxes are ignored; only unverified

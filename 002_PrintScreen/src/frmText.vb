@@ -18,7 +18,10 @@ Public Class frmText
             fntSize = (Me.Height - 42) * 0.663F
             ' A window 48 pixels tall or less keeps its previous font.
             If (fntSize > 4) Then
+                Dim OldFont As System.Drawing.Font = txtText.Font
                 txtText.Font = New System.Drawing.Font(txtText.Font.Name, fntSize, Drawing.FontStyle.Regular)
+                ' The font made by the previous resize is released; the window's own font is kept.
+                If OldFont IsNot Me.Font Then OldFont.Dispose()
             End If
 
         End If
