@@ -26,7 +26,7 @@ Partial Class frmExpiredMilk
         Me.lblTheNews = New System.Windows.Forms.Label
         Me.txtChoices = New System.Windows.Forms.TextBox
         Me.btnBuy = New System.Windows.Forms.Button
-        Me.btnPerusebtnPeruse = New System.Windows.Forms.Button
+        Me.btnPeruse = New System.Windows.Forms.Button
         Me.btnExit = New System.Windows.Forms.Button
         Me.Label1 = New System.Windows.Forms.Label
         Me.prcPuchase = New System.Diagnostics.Process
@@ -73,14 +73,14 @@ Partial Class frmExpiredMilk
         Me.btnBuy.Text = "Purchase the program via PayPal and download the full version."
         Me.btnBuy.UseVisualStyleBackColor = True
         '
-        'btnPerusebtnPeruse
+        'btnPeruse
         '
-        Me.btnPerusebtnPeruse.Location = New System.Drawing.Point(319, 186)
-        Me.btnPerusebtnPeruse.Name = "btnPerusebtnPeruse"
-        Me.btnPerusebtnPeruse.Size = New System.Drawing.Size(340, 23)
-        Me.btnPerusebtnPeruse.TabIndex = 2
-        Me.btnPerusebtnPeruse.Text = "Visit the program's website and ponder your decision."
-        Me.btnPerusebtnPeruse.UseVisualStyleBackColor = True
+        Me.btnPeruse.Location = New System.Drawing.Point(319, 186)
+        Me.btnPeruse.Name = "btnPeruse"
+        Me.btnPeruse.Size = New System.Drawing.Size(340, 23)
+        Me.btnPeruse.TabIndex = 2
+        Me.btnPeruse.Text = "Visit the program's website and ponder your decision."
+        Me.btnPeruse.UseVisualStyleBackColor = True
         '
         'btnExit
         '
@@ -119,7 +119,7 @@ Partial Class frmExpiredMilk
         Me.ClientSize = New System.Drawing.Size(705, 284)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.btnExit)
-        Me.Controls.Add(Me.btnPerusebtnPeruse)
+        Me.Controls.Add(Me.btnPeruse)
         Me.Controls.Add(Me.btnBuy)
         Me.Controls.Add(Me.txtChoices)
         Me.Controls.Add(Me.lblTheNews)
@@ -137,7 +137,7 @@ Partial Class frmExpiredMilk
     Friend WithEvents lblTheNews As System.Windows.Forms.Label
     Friend WithEvents txtChoices As System.Windows.Forms.TextBox
     Friend WithEvents btnBuy As System.Windows.Forms.Button
-    Friend WithEvents btnPerusebtnPeruse As System.Windows.Forms.Button
+    Friend WithEvents btnPeruse As System.Windows.Forms.Button
     Friend WithEvents btnExit As System.Windows.Forms.Button
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents prcPuchase As System.Diagnostics.Process

@@ -42,7 +42,7 @@ Public Class frmExpiredMilk
         prcPuchase.Start()
     End Sub
 
-    Private Sub btnPerusebtnPeruse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPerusebtnPeruse.Click
+    Private Sub btnPeruse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPeruse.Click
         prcPuchase.StartInfo.FileName = ExpiredMilkFrm.AppsWebPage
         prcPuchase.Start()
     End Sub
