@@ -63,7 +63,6 @@ Friend Class DirectoryDataClass
     ''' </summary>
     Friend Function SearchForNewFile() As String
         Dim FileFound As String = ""
-        Dim Answer As String = ""
         Dim TestFile As String
 
         For Each FileChk As String In Directorys
@@ -77,8 +76,7 @@ Friend Class DirectoryDataClass
             End If
         Next
 
-        Answer = FileFound
-        Return Answer
+        Return FileFound
     End Function
 
 End Class

@@ -5,7 +5,7 @@ Module Routines
         Dim LineBreak As String = vbCrLf
         Dim App As String = My.Application.Info.Description & LineBreak & LineBreak
 
-        About = Application.ProductName & LineBreak & "Version " & Application.ProductVersion & LineBreak & "" & My.Application.Info.Copyright & LineBreak & "All Rights Reserved" & LineBreak & LineBreak & App & LineBreak
+        About = Application.ProductName & LineBreak & "Version " & Application.ProductVersion & LineBreak & My.Application.Info.Copyright & LineBreak & "All Rights Reserved" & LineBreak & LineBreak & App & LineBreak
     End Function
 
 

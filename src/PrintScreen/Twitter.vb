@@ -120,14 +120,14 @@ Public Class Twitter
             Dim imageContent As Byte() = File.ReadAllBytes(Filename)
             ' A random boundary is unlikely to occur inside the image bytes.
             Dim boundary As String = Guid.NewGuid().ToString()
-            Dim boundaryStart As String = String.Format("--{0}", (boundary))
-            Dim boundaryEnd As String = String.Format("--{0}--", (boundary))
+            Dim boundaryStart As String = String.Format("--{0}", boundary)
+            Dim boundaryEnd As String = String.Format("--{0}--", boundary)
             Dim request As HttpWebRequest = DirectCast(WebRequest.Create(My.Settings.TwitPicAddress), HttpWebRequest)
             With request
                 .PreAuthenticate = True
                 .AllowWriteStreamBuffering = True
 
-                .ContentType = String.Format("multipart/form-data; boundary={0}", (boundary))
+                .ContentType = String.Format("multipart/form-data; boundary={0}", boundary)
                 .Method = "POST"
             End With
 
@@ -146,7 +146,7 @@ Public Class Twitter
                 Return String.Empty
             End If
 
-            Dim imageHeader As String = String.Format("Content-Disposition: file; name=""{0}""; filename=""{1}""", ("media"), (Filename))
+            Dim imageHeader As String = String.Format("Content-Disposition: file; name=""{0}""; filename=""{1}""", "media", Filename)
             ' ISO-8859-1 maps every byte 0-255 to one character and back. Decoding here and
             ' encoding the whole body with it below therefore leaves the image bytes unchanged.
             Dim imageData As String = System.Text.Encoding.GetEncoding("iso-8859-1").GetString(imageContent)
@@ -156,24 +156,24 @@ Public Class Twitter
             With sb
                 .AppendLine(boundaryStart)
                 .AppendLine(imageHeader)
-                .AppendLine(String.Format("Content-Type: {0}", (imageMimeType)))
+                .AppendLine(String.Format("Content-Type: {0}", imageMimeType))
                 .AppendLine()
                 .AppendLine(imageData)
 
                 .AppendLine(boundaryStart)
-                .AppendLine(String.Format("Content-Disposition: form-data; name=""{0}""", ("username")))
+                .AppendLine(String.Format("Content-Disposition: form-data; name=""{0}""", "username"))
                 .AppendLine()
                 .AppendLine(Username)
 
                 .AppendLine(boundaryStart)
-                .AppendLine(String.Format("Content-Disposition: form-data; name=""{0}""", ("password")))
+                .AppendLine(String.Format("Content-Disposition: form-data; name=""{0}""", "password"))
                 .AppendLine()
                 .AppendLine(Password)
 
                 ' The message part is left out when the text is empty.
                 If Not String.IsNullOrEmpty(Message) Then
                     .AppendLine(boundaryStart)
-                    .AppendLine(String.Format("Content-Disposition: form-data; name=""{0}""", ("message")))
+                    .AppendLine(String.Format("Content-Disposition: form-data; name=""{0}""", "message"))
                     .AppendLine()
                     .AppendLine(Message)
                 End If

@@ -4,7 +4,7 @@
 ''' </summary>
 Public Class frmCleanClip
     Dim HndlCRLF As Boolean = False
-    Dim CRLF As String = CStr(vbCrLf)
+    Dim CRLF As String = vbCrLf
 
     Private Sub frmCleanClip_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim strTemp As String = ""

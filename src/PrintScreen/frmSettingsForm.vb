@@ -163,10 +163,6 @@ Public Class frmSettingsForm
     End Sub
     Private Sub btnAddDirectory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddDirectory.Click
         Dim Directory As String = ""
-        Dim filename As String
-        Dim objTextList As New TextListClass
-
-        filename = ""
 
         fldWatch.Description = "Choose the Directory to watch?"
         If fldWatch.ShowDialog = Windows.Forms.DialogResult.OK Then

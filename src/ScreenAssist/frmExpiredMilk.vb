@@ -23,7 +23,7 @@ Public Class frmExpiredMilk
         Me.Text = ExpiredMilk.RefAppInfo.AssemblyName & " Trial Expired."
 
         ' Only the <APPNAME> placeholder is replaced, using the assembly Title.
-        Me.txtChoices.Text = My.Resources.ExpiredMilk.ToString.Replace("<APPNAME>", Me.ExpiredMilkFrm.RefAppInfo.Title)
+        Me.txtChoices.Text = My.Resources.ExpiredMilk.Replace("<APPNAME>", Me.ExpiredMilkFrm.RefAppInfo.Title)
 
         ' Without Artwork the bundled bitmap is shown instead.
         If IsNothing(Artwork) Then
